@@ -18,7 +18,6 @@ Public Class ip_ippackageview_aspx
         MyBase.New()
         Me.AppRelativeVirtualPath = "~/IP/IpPackageView.aspx"
         If Not __initialized Then
-            __stringResource = Me.ReadStringResource()
             Dim dependencies(1) As String
             dependencies(0) = "~/IP/IpPackageView.aspx"
             dependencies(1) = "~/IP/IpPackageView.aspx.vb"
@@ -73,10 +72,10 @@ Public Class ip_ippackageview_aspx
     Private Sub __BuildControl__control4(ByVal __ctrl As Control)
         Dim headerCell As HtmlTableCell
         Dim parser As IParserAccessor = __ctrl
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 1908, True))
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<table class=""CommonTable"" style=""width:100%;"">" & vbCrLf & "<tr>" & vbCrLf & "<td><b>No</b></td>" & vbCrLf & "<td><b>Procedure</b></td>" & vbCrLf & "<td><b>Doctor</b></td>" & vbCrLf & "<td><b>Schedule Date</b></td>" & vbCrLf & "<td></td>" & vbCrLf))
         headerCell = Me.__BuildControl__control5()
         parser.AddParsedSubObject(headerCell)
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1908, 481, True))
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "<td style=""text-align: center;""><b>Close</b></td>" & vbCrLf & "</tr>" & vbCrLf))
     End Sub
 
     <DebuggerNonUserCode()> _
@@ -273,7 +272,7 @@ Public Class ip_ippackageview_aspx
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                                          "))
         pdCodeField = Me.__BuildControl__control16()
         parser.AddParsedSubObject(pdCodeField)
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2389, 311, True))
+        parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</td>" & vbCrLf & "</tr>" & vbCrLf))
     End Sub
 
     <DebuggerNonUserCode()> _
@@ -429,7 +428,7 @@ Public Class ip_ippackageview_aspx
         Me.InitializeCulture()
         Dim pageForm As HtmlForm
         Dim parser As IParserAccessor = __ctrl
-        parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2700, 15678, True))
+        parser.AddParsedSubObject(New LiteralControl("<!DOCTYPE html>" & vbCrLf & "<html>" & vbCrLf & "<head>" & vbCrLf & "<title>Package Schedule</title>" & vbCrLf & "<script type=""text/javascript"">" & vbCrLf & "function ShowError(type, message) { alert(type + ': ' + message); }" & vbCrLf & "</script>" & vbCrLf & "</head>" & vbCrLf & "<body>" & vbCrLf))
         pageForm = Me.__BuildControlform1()
         parser.AddParsedSubObject(pageForm)
         parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf))
@@ -438,7 +437,6 @@ Public Class ip_ippackageview_aspx
     <DebuggerNonUserCode()> _
     Protected Overrides Sub FrameworkInitialize()
         MyBase.FrameworkInitialize()
-        Me.SetStringResourcePointer(__stringResource, 0)
         Me.__BuildControlTree(Me)
         Me.AddWrappedFileDependencies(__fileDependencies)
         Me.Request.ValidateInput()
