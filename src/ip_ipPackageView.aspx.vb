@@ -1,5 +1,4 @@
 Imports Cylaza.Sysatro.CAS.Domain
-Imports System.Text
 Imports Cylaza.Sysatro.CAS.Core
 Imports System.Collections.Generic
 Imports System.Web
@@ -20,8 +19,6 @@ Public Class IP_IpPackageView
         Try
             Dim objpkg As New BillingBLL
             Dim dtschedule As DataTable
-            Dim _genfun As New GenFunction
-            Dim sb As New StringBuilder
             dtschedule = objpkg.GetProcedureDetailsByPatientID(bmcslno)
             If Not dtschedule Is Nothing Then
                 If dtschedule.Rows.Count > 0 Then
@@ -45,7 +42,7 @@ Public Class IP_IpPackageView
             Dim pkglist As New List(Of PackageUpdateDto)
             Dim pkg As PackageUpdateDto
             Dim objpkg As New BillingBLL
-            Dim status As String
+            Dim status As Boolean
             Dim lblslno As Label
             Dim bmccount As String = ""
             Dim pdcode As String = ""
@@ -53,7 +50,7 @@ Public Class IP_IpPackageView
                 pkg = New PackageUpdateDto
                 status = CType(rptProcedure.Items(i).FindControl("chkclose"), CheckBox).Checked
                 lblslno = CType(rptProcedure.Items(i).FindControl("lblSlno"), Label)
-                If status = "True" And lblslno.Text = "Pending" Then
+                If status And lblslno.Text = "Pending" Then
                     bmccount = CType(rptProcedure.Items(i).FindControl("hidbmccount"), HiddenField).Value
                     pdcode = CType(rptProcedure.Items(i).FindControl("hidpdcode"), HiddenField).Value
                     pkg.bmcpk_bmcslno = bmcslno
