@@ -10,7 +10,6 @@ Public Class ip_ippackageview_aspx
     Inherits Global.IP_IpPackageView
 
     Private Shared __initialized As Boolean
-    Private Shared __stringResource As Object
     Private Shared __fileDependencies As Object
 
     <DebuggerNonUserCode()> _
